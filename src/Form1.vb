@@ -125,7 +125,14 @@ Public Class Form1
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        If My.Computer.Network.Ping(TextBox1.Text) Then
+        Dim Responde As Boolean
+        ' An empty address, or a name that does not resolve, counts as no response.
+        Try
+            Responde = TextBox1.Text <> "" AndAlso My.Computer.Network.Ping(TextBox1.Text)
+        Catch ex As Exception
+            Responde = False
+        End Try
+        If Responde Then
             MsgBox("DAR o PC con IP" & TextBox1.Text & " Respondiendo correctamente", MsgBoxStyle.Information, "Aviso!")
         Else
             MsgBox("DAR o PC con IP" & TextBox1.Text & " no responde", MsgBoxStyle.Exclamation, "Aviso!")

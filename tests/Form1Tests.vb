@@ -93,6 +93,12 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub PingSaysEmptyOrUnknownAddressDoesNotRespond()
+        Assert.Equal("DAR o PC con IP no responde", Click("Button2", "TextBox1", ""))
+        Assert.Equal("DAR o PC con IPno-such-host.invalid no responde", Click("Button2", "TextBox1", "no-such-host.invalid"))
+    End Sub
+
+    <Fact>
     Public Sub CurrentHourArrivesUnderItsDayFolder()
         Dim hour = RecordNow()
         Click("Button1")

@@ -42,12 +42,10 @@ Public Class Form1
         Dim Agno As Integer
         Dim Dia As Integer
         Dim Mes As Integer
-        Dim Hora As Integer
 
         Agno = DateTime.Now.Year
         Mes = DateTime.Now.Month
         Dia = DateTime.Now.Day
-        Hora = DateTime.Now.Hour
 
         ' The local target stops at the month folder; the recursive copy adds the day folder under
         ' it.
@@ -58,16 +56,6 @@ Public Class Form1
 
     End Sub
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Dim Agno As Integer
-        Dim Dia As Integer
-        Dim Mes As Integer
-        Dim Hora As Integer
-
-        Agno = DateTime.Now.Year
-        Mes = DateTime.Now.Month
-        Dia = DateTime.Now.Day
-        Hora = DateTime.Now.Hour
-
         IO.Directory.CreateDirectory(PathPC & "/" & TextBox1.Text & "/Mic1/" & TextBox3.Text & "/" & TextBox4.Text & "/")
         IO.Directory.CreateDirectory(PathPC & "/" & TextBox1.Text & "/Mic2/" & TextBox3.Text & "/" & TextBox4.Text & "/")
         ' TextBox5 holds the day. The text boxes are used exactly as typed, so "03" and "3" are
@@ -78,16 +66,6 @@ Public Class Form1
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
-        Dim Agno As Integer
-        Dim Dia As Integer
-        Dim Mes As Integer
-        Dim Hora As Integer
-
-        Agno = DateTime.Now.Year
-        Mes = DateTime.Now.Month
-        Dia = DateTime.Now.Day
-        Hora = DateTime.Now.Hour
-
         IO.Directory.CreateDirectory(PathPC & "/" & TextBox1.Text & "/Mic1/" & TextBox6.Text & "/" & TextBox7.Text & "/" & TextBox8.Text & "/")
         IO.Directory.CreateDirectory(PathPC & "/" & TextBox1.Text & "/Mic2/" & TextBox6.Text & "/" & TextBox7.Text & "/" & TextBox8.Text & "/")
         ' TextBox9 holds the hour; the remote hour folder is copied into the local day folder.

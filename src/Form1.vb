@@ -7,7 +7,7 @@ Public Class Form1
     ''' the quoted argument early. Example: ab"c becomes "abc".
     ''' </summary>
     Private Function QuoteArg(ByVal value As String) As String
-        Return Chr(34) & Replace(value, Chr(34), "") & Chr(34)
+        Return ControlChars.Quote & Replace(value, ControlChars.Quote, "") & ControlChars.Quote
     End Function
 
     ''' <summary>
